@@ -8,7 +8,7 @@ Public Class Form1Tests
     Public Sub Abbruch_ends_the_started_program()
         Dim start As New ProcessStartInfo("mono", """" & Path.Combine(Folder, "WindowsApplication1.exe") & """") With {.UseShellExecute = False}
         start.EnvironmentVariables("MONO_IOMAP") = "all"
-        Application.DoEvents() ' sends the X server what Mono keeps of windows that other tests closed
+        Application.DoEvents() ' destroys the windows of forms that other tests closed: only the program's Abbruch is left
         Using program = Process.Start(start)
             Try
                 Dim button = Run("timeout", "30 xdotool search --sync --name ^Abbruch$").Split(ControlChars.Lf)(0)
